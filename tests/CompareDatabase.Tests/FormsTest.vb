@@ -24,7 +24,9 @@ Public MustInherit Class FormsTest
         Directory.Delete(Folder, True)
     End Sub
 
-    Private Shared Sub CloseForms()
+    ''' <summary>Disposes this thread's default forms, which Application.OpenForms would keep.</summary>
+    Protected Shared Sub CloseForms()
+        Forms.Form_start = Nothing
         Forms.Form_Report = Nothing
         Forms.Form_therd = Nothing
         Forms.Form_scand = Nothing

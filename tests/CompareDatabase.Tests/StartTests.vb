@@ -6,13 +6,15 @@ Public Class StartTests
 
     ''' <summary>
     ''' Runs the program as it starts, through My.MyApplication, on a thread of its own (Mono keeps
-    ''' the program's quit on that thread), and calls onTick there on each tick of its message loop.
-    ''' True when the program ended by itself, False when it had to be ended after a minute.
+    ''' the program's quit on that thread), and calls beforeRun there first, then onTick on each tick
+    ''' of its message loop. True when the program ended by itself, False when it had to be ended
+    ''' after a minute.
     ''' </summary>
-    Private Shared Function RunProgram(onTick As Action) As Boolean
+    Private Shared Function RunProgram(onTick As Action, Optional beforeRun As Action = Nothing) As Boolean
         Dim endedByItself As Boolean = True
         Dim program As New Threading.Thread(
             Sub()
+                If beforeRun IsNot Nothing Then beforeRun()
                 Dim started As Date = Date.Now
                 Using timer As New Timer With {.Interval = 100}
                     AddHandler timer.Tick,
@@ -27,6 +29,7 @@ Public Class StartTests
                     timer.Start()
                     Call New Compare_Database.My.MyApplication().Run({})
                 End Using
+                CloseForms()
             End Sub)
         program.SetApartmentState(Threading.ApartmentState.STA)
         program.Start()
@@ -40,14 +43,13 @@ Public Class StartTests
         Dim picture As Image = Nothing
         Assert.True(RunProgram(
             Sub()
-                For Each form As Form In Application.OpenForms
-                    If form.Visible AndAlso Not shown.Contains(form.Name) Then shown.Add(form.Name)
-                Next
                 If Forms.Form_scand.Visible Then
+                    shown.Add(Forms.Form_scand.Name)
                     picture = Forms.Form_scand.PictureBox1.Image
                     Forms.Form_scand.Close()
                 End If
-            End Sub))
+            End Sub,
+            Sub() AddHandler Forms.Form_start.VisibleChanged, Sub(splash, e) If CType(splash, Form).Visible Then shown.Add(CType(splash, Form).Name)))
 
         Assert.Equal({"Form_start", "Form_scand"}, shown.ToArray())
         Assert.NotNull(picture)
