@@ -11,7 +11,7 @@ Namespace Global.Microsoft.Reporting.WinForms
     Public Class ReportViewer
         Inherits UserControl
 
-        Private ReadOnly page As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
+        Private ReadOnly page As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .TabStop = False}
 
         Public ReadOnly Property LocalReport As New LocalReport
 
