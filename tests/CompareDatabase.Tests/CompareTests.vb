@@ -2,7 +2,8 @@ Imports Compare_Database
 
 ''' <summary>
 ''' J4 test connection, J5 enter the first database, J6 its fields, J7 the second database and the
-''' table comparison, J8 the field comparison, J9 saving the report: on two SQLite databases.
+''' table comparison, J8 the field comparison, J9 saving and J10 printing the report: on two SQLite
+''' databases.
 ''' </summary>
 Public Class CompareTests
     Inherits FormsTest
@@ -145,5 +146,27 @@ Public Class CompareTests
             If Directory.Exists(saved) Then Directory.Delete(saved, True)
             If Not Directory.EnumerateFileSystemEntries(Path.GetDirectoryName(saved)).Any() Then Directory.Delete(Path.GetDirectoryName(saved))
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintingShowsTheCheckedOptionsReport()
+        Dim therd As Form_therd = EnterNewDatabase()
+        CompareFirstTables(therd)
+        Dim options As New Dictionary(Of RadioButton, String) From {
+            {therd.RadsamTable, therd.samTable}, {therd.RaddfrTable, therd.dfrTable}, {therd.RadsamFilde, therd.samFilde},
+            {therd.RaddfrFilde, therd.dfrFilde}, {therd.RadAllreport, therd.TextOther.Text}, {therd.RadoldTable, therd.oldTable},
+            {therd.RadnewTable, therd.newTable}, {therd.RadoldFilde, therd.oldFilde}, {therd.RadnewFilde, therd.newFilde}}
+        For Each chosen In options
+            chosen.Key.Checked = True
+            Assert.Empty(Answering(DialogResult.OK, AddressOf therd.ButPrint.PerformClick))
+            Assert.Equal(chosen.Value, Forms.Form_Report.ReportViewer1.Controls(0).Text)
+            Forms.Form_Report = Nothing
+        Next
+
+        therd.TextOther.Text = ""
+        therd.RadAllreport.Checked = True
+        Assert.Equal({"لم يتم كتابة شي لطباعته"}, Answering(DialogResult.OK, AddressOf therd.ButPrint.PerformClick))
+        Assert.True(Forms.Form_Report.Visible)
+        Assert.Equal("", Forms.Form_Report.ReportViewer1.Controls(0).Text)
     End Sub
 End Class
