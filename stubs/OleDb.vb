@@ -91,7 +91,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Friend Function OpenDatabase() As SqliteConnection
-            If State <> ConnectionState.Open Then Throw New InvalidOperationException("ExecuteReader requires an open and available Connection. The connection's current state is closed.")
+            If State <> ConnectionState.Open Then Throw New InvalidOperationException("Invalid operation. The connection is closed.")
             Return database
         End Function
     End Class
