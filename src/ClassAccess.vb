@@ -43,6 +43,7 @@ Public Class ClassAccess
             End If
 
 
+            cn.Close()
             cn = New OleDbConnection(connectionstring)
             cn.Open()
             ' The fourth restriction filters TABLE_TYPE to "TABLE", so views and system tables are
@@ -84,6 +85,7 @@ Public Class ClassAccess
                 Dim reader23 As OleDbDataReader = cmd2.ExecuteReader(CommandBehavior.KeyInfo)
 
                 xyz = reader23.GetSchemaTable()
+                reader23.Close()
 
             Next
 

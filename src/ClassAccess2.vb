@@ -40,6 +40,7 @@ Public Class ClassAccess2
                     connectionstring2 = [String].Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
                 End If
             End If
+            cnn.Close()
             cnn = New OleDbConnection(connectionstring2)
             cnn.Open()
             ' The Tables restrictions are catalog, schema, table name and type, so setting only
@@ -70,6 +71,7 @@ Public Class ClassAccess2
                 command.CommandText = [String].Format("select top 1 * from [{0}]", Replace(tableName, "]", "]]"))
                 Dim reader As OleDbDataReader = command.ExecuteReader(CommandBehavior.KeyInfo)
                 xyz2 = reader.GetSchemaTable()
+                reader.Close()
             Next row
             For Each xxx As DataRow In xyz2.Rows
                 Dim idx As Integer = dgv.Rows.Add()

@@ -146,6 +146,10 @@ Namespace Global.System.Data.OleDb
             Next
             Return schema
         End Function
+
+        Public Sub Close()
+            reader.Close()
+        End Sub
     End Class
 
     Public Class OleDbException
