@@ -31,8 +31,8 @@ Public Class Form_therd
         If database2 = True Then
 
             clconacssess2.connectionaccess2(Form_scand.txtpath, Form_scand.txtpass, Form_scand.Checkuser_and_pass, DataGridView4)
-            ' Item(0, 0) throws when B has no tables.
-            clconacssess2.showfieldsaccess2(DataGridView1, DataGridView4.Item(0, 0).Value.ToString)
+            ' When B has no tables, the fields grid is only cleared.
+            clconacssess2.showfieldsaccess2(DataGridView1, If(DataGridView4.Rows.Count > 0, DataGridView4.Item(0, 0).Value.ToString, ""))
             TextOther.Text = dataone.Text + " --> A" + Environment.NewLine
             TextOther.Text += datatow.Text + " --> B" + Environment.NewLine
             ' Every report string gets the same A/B legend, so each saved file can be read on its
@@ -53,8 +53,9 @@ Public Class Form_therd
 
             ' CornflowerBlue on both cells marks a name match. The two loops below list any cell
             ' without it as missing from the other side. Duplicate names add one line per matching
-            ' pair.
+            ' pair. An A cell's color from an earlier B is cleared first.
             For a As Integer = 0 To DataGridView2.Rows.Count - 1
+                DataGridView2.Item(0, a).Style.BackColor = Color.Empty
                 For b As Integer = 0 To DataGridView4.Rows.Count - 1
                     If DataGridView2.Item(0, a).Value.ToString = DataGridView4.Item(0, b).Value.ToString Then
 
@@ -112,8 +113,8 @@ Public Class Form_therd
         If Form_scand.Butshow.Visible = True Then
             clconacssess.connectionaccess(Form_scand.txtpath, Form_scand.txtpass, Form_scand.Checkuser_and_pass, DataGridView2)
 
-            ' Item(0, 0) throws when A has no tables.
-            clconacssess.showfieldsaccess(DataGridView3, DataGridView2.Item(0, 0).Value.ToString)
+            ' When A has no tables, the fields grid is only cleared.
+            clconacssess.showfieldsaccess(DataGridView3, If(DataGridView2.Rows.Count > 0, DataGridView2.Item(0, 0).Value.ToString, ""))
 
         End If
     End Sub
@@ -127,7 +128,8 @@ Public Class Form_therd
     End Sub
 
     Private Sub DataGridView4_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView4.CellClick
-        If DataGridView4.Rows.Count > 0 Then
+        ' With no table in A or in B there is nothing to compare.
+        If DataGridView4.Rows.Count > 0 And DataGridView2.Rows.Count > 0 Then
             ' Cancel returns before any grid color or report text changes.
             If DataGridView4.CurrentCell.Value.ToString <> DataGridView2.CurrentCell.Value.ToString Then
                 If MessageBox.Show("لقد قمت بإختيار جدولين مختلفين بالاسم. هل تريد المتابعة", "تنبية", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign) = Windows.Forms.DialogResult.OK Then
@@ -143,6 +145,11 @@ Public Class Form_therd
             dfrFilde += Environment.NewLine + "-------------------------------------" + Environment.NewLine + "A." + DataGridView2.CurrentCell.Value.ToString + "  With  B." + DataGridView4.CurrentCell.Value.ToString + Environment.NewLine + Environment.NewLine
             oldFilde += Environment.NewLine + "-------------------------------------" + Environment.NewLine + "A." + DataGridView2.CurrentCell.Value.ToString + "  With  B." + DataGridView4.CurrentCell.Value.ToString + Environment.NewLine + Environment.NewLine
             newFilde += Environment.NewLine + "-------------------------------------" + Environment.NewLine + "A." + DataGridView2.CurrentCell.Value.ToString + "  With  B." + DataGridView4.CurrentCell.Value.ToString + Environment.NewLine + Environment.NewLine
+            ' The A fields keep their colors from the last compare until they are cleared here.
+            For b As Integer = 0 To DataGridView3.Rows.Count - 1
+                DataGridView3.Item(0, b).Style.BackColor = Color.Empty
+                DataGridView3.Item(1, b).Style.BackColor = Color.Empty
+            Next b
             For a As Integer = 0 To DataGridView1.Rows.Count - 1
                 For b As Integer = 0 To DataGridView3.Rows.Count - 1
                     ' Blue on both columns means same name and same type. Red on the type column
@@ -223,6 +230,7 @@ Public Class Form_therd
     Private Sub ButPrint_Click(sender As Object, e As EventArgs) Handles ButPrint.Click
         If TextOther.Text = "" Then
             MsgBox("لم يتم كتابة شي لطباعته")
+            Exit Sub
         End If
         Form_Report.Show()
     End Sub

@@ -19,10 +19,12 @@ Public Class CompareTests
         OldDatabase = MakeDatabase("old" & stamp & ".mdb",
             "create table Customers(ID COUNTER, Name TEXT(50), Born DATETIME)",
             "create table Orders(ID COUNTER, Total DOUBLE)",
+            "insert into Orders(Total) values(9.5)",
             "create table OldOnly(X INTEGER)",
             "create view Report as select * from Customers")
         NewDatabase = MakeDatabase("new" & stamp & ".mdb",
             "create table Customers(ID COUNTER, Name INTEGER, Email TEXT(80))",
+            "insert into Customers(Name) values(1)",
             "create table NewOnly(Y TEXT)",
             "create table Orders(ID COUNTER, Total DOUBLE)")
         scand.Show()
@@ -37,13 +39,25 @@ Public Class CompareTests
 
     Private Function EnterNewDatabase() As Form_therd
         Dim therd As Form_therd = EnterOldDatabase()
+        ChooseSecondDatabase(therd, NewDatabase)
+        Return therd
+    End Function
+
+    Private Sub ChooseSecondDatabase(therd As Form_therd, file As String)
         therd.ButOK.PerformClick()
-        scand.txtpath.Text = NewDatabase
+        scand.txtpath.Text = file
         scand.ButOK.PerformClick()
         ' The window manager activates the shown window; the test raises that event itself.
         Raise(therd, "OnActivated", EventArgs.Empty)
-        Return therd
-    End Function
+    End Sub
+
+    ''' <summary>
+    ''' Writes to the database from another connection, which a reader left open by the program
+    ''' would block.
+    ''' </summary>
+    Private Sub WriteFromAnotherProgram(file As String)
+        MakeDatabase(file, "create table Added(X INTEGER)")
+    End Sub
 
     Private Shared Sub CompareFirstTables(therd As Form_therd)
         ClickCell(therd.DataGridView2, 0)
@@ -85,6 +99,7 @@ Public Class CompareTests
 
         Assert.Equal({"ID", "Total"}, Column(therd.DataGridView3, 0))
         Assert.Equal({"Int64", "Double"}, Column(therd.DataGridView3, 1))
+        WriteFromAnotherProgram(OldDatabase)
     End Sub
 
     <Fact>
@@ -103,6 +118,11 @@ Public Class CompareTests
         Assert.EndsWith(" جداول غير موجوده " & NL & oldOnly, therd.oldTable)
         Assert.EndsWith(" جداول غير موجوده " & NL & newOnly, therd.newTable)
         Assert.Contains(matching & NL & " جداول غير موجوده " & NL & oldOnly & newOnly, therd.TextOther.Text)
+        WriteFromAnotherProgram(NewDatabase)
+
+        ' A second B without Orders: A.Orders, matched by the first B, is now missing.
+        ChooseSecondDatabase(therd, MakeDatabase("other.mdb", "create table Customers(ID COUNTER)"))
+        Assert.EndsWith(" جداول غير موجوده " & NL & oldOnly & "A.Orders  not in   B" & NL, therd.oldTable)
     End Sub
 
     <Fact>
@@ -125,6 +145,10 @@ Public Class CompareTests
         Assert.EndsWith(" حقول غير موجوده " & NL & "A.Born  not in  B.Customers" & NL, therd.oldFilde)
         Assert.EndsWith(" حقول غير موجوده " & NL & "B.Email  not in  A.Customers" & NL, therd.newFilde)
         Assert.StartsWith(report & NL & "-------------------------------------" & NL & "A.Customers  With  B.Customers", therd.TextOther.Text)
+
+        ' Another B table for the same A table: the A fields' colors from Customers don't count.
+        Assert.Single(Answering(DialogResult.OK, Sub() ClickCell(therd.DataGridView4, 2)))
+        Assert.EndsWith("A.Name  not in  B.Orders" & NL & "A.Born  not in  B.Orders" & NL & "B.Total  not in  A.Customers" & NL, therd.dfrFilde)
     End Sub
 
     <Fact>
@@ -166,7 +190,6 @@ Public Class CompareTests
         therd.TextOther.Text = ""
         therd.RadAllreport.Checked = True
         Assert.Equal({"لم يتم كتابة شي لطباعته"}, Answering(DialogResult.OK, AddressOf therd.ButPrint.PerformClick))
-        Assert.True(Forms.Form_Report.Visible)
-        Assert.Equal("", Forms.Form_Report.ReportViewer1.Controls(0).Text)
+        Assert.False(Application.OpenForms.OfType(Of Form_Report)().Any())
     End Sub
 End Class
