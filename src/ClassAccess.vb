@@ -1,26 +1,23 @@
 Imports System.Data.OleDb
-Imports System.Data.SqlClient
 
 
 Public Class ClassAccess
     Public mytb As New DataTable
-    Public xyz As New DataTable
+    Public fieldSchema As New DataTable
     Public connectionstring As String
     Public cn As New OleDbConnection(connectionstring)
 
     Public Sub connectionaccess(ByVal chemin As TextBox, ByVal password As TextBox, ByVal chkcodeaccess As CheckBox, ByVal dgvtable As DataGridView)
-        Dim x As String
-        Dim y As String
-        Dim list As String
+        Dim cheminfile As String
+        Dim password1 As String
         Try
             ' Clearing first stops a reconnect from appending to the previous table list.
             mytb.Clear()
             dgvtable.Rows.Clear()
-            x = chemin.Text
-            y = password.Text
-            list = "MS Access -file: " & x
+            cheminfile = chemin.Text
+            password1 = password.Text
 
-            If x = "" Then
+            If cheminfile = "" Then
                 MsgBox("لم يتم اختيار قاعدة بينات بعد")
                 Exit Sub
             End If
@@ -29,16 +26,16 @@ Public Class ClassAccess
             If chkcodeaccess.Checked = False Then
                 ' The extension picks the provider: ACE 12.0 for .accdb, and Jet 4.0 for any other
                 ' path.
-                If x.EndsWith("accdb") = True Then
-                    connectionstring = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Persist Security info=false;", x)
+                If cheminfile.EndsWith("accdb") = True Then
+                    connectionstring = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Persist Security info=false;", cheminfile)
                 Else
-                    connectionstring = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Persist Security info=false;", x)
+                    connectionstring = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Persist Security info=false;", cheminfile)
                 End If
             Else
-                If x.EndsWith("accdb") = True Then
-                    connectionstring = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Jet OLEDB:Database Password={1};", x, y)
+                If cheminfile.EndsWith("accdb") = True Then
+                    connectionstring = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
                 Else
-                    connectionstring = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};", x, y)
+                    connectionstring = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
                 End If
             End If
 
@@ -65,12 +62,11 @@ Public Class ClassAccess
 
     Sub showfieldsaccess(ByVal dgv As DataGridView, ByVal table As String)
         Try
-            xyz.Clear()
+            fieldSchema.Clear()
             ' Unbinding must come before Rows.Clear, because a DataGridView throws when rows are
             ' cleared while it is data-bound.
             dgv.DataSource = Nothing
             dgv.Rows.Clear()
-            Dim xz As String = table
 
 
             For Each row In mytb.Rows
@@ -80,22 +76,22 @@ Public Class ClassAccess
                 ' Doubling "]" keeps a table name that contains a closing bracket inside the
                 ' bracketed identifier. TOP 1 is used because only the column schema is needed,
                 ' not the data.
-                cmd2.CommandText = String.Format("select top 1 * from [{0}]", Replace(xz, "]", "]]"))
+                cmd2.CommandText = String.Format("select top 1 * from [{0}]", Replace(table, "]", "]]"))
 
-                Dim reader23 As OleDbDataReader = cmd2.ExecuteReader(CommandBehavior.KeyInfo)
+                Dim reader As OleDbDataReader = cmd2.ExecuteReader(CommandBehavior.KeyInfo)
 
-                xyz = reader23.GetSchemaTable()
-                reader23.Close()
+                fieldSchema = reader.GetSchemaTable()
+                reader.Close()
 
             Next
 
-            For Each ER As DataRow In xyz.Rows
+            For Each field As DataRow In fieldSchema.Rows
                 Dim z As Integer
                 z = dgv.Rows.Add()
 
-                dgv.Rows(z).Cells(0).Value = ER(0).ToString
+                dgv.Rows(z).Cells(0).Value = field(0).ToString
                 ' Column 5 of the schema table is DataType, so "System.Int32" is shown as "Int32".
-                dgv.Rows(z).Cells(1).Value = ER(5).ToString.Replace("System.", "")  'int 32 au 64....
+                dgv.Rows(z).Cells(1).Value = field(5).ToString.Replace("System.", "")  'int 32 au 64....
 
             Next
 
@@ -107,15 +103,15 @@ Public Class ClassAccess
     End Sub
 
     Public Sub Access_1997_2003(ByVal txtchemin As TextBox)
-        Dim x23 As New OpenFileDialog
-        With x23
+        Dim dialog As New OpenFileDialog
+        With dialog
             .ShowHelp = True
             .Title = "choose database access al version"
             .Filter = "Access 1997-2003 (*.mdb)|*.mdb"
             .ShowDialog()
 
 
-            If .FileName.Length And CInt(.FileName.EndsWith("mdb")) Or CInt(.FileName.EndsWith("accdb")) Then
+            If .FileName.Length And .FileName.EndsWith("mdb") Or .FileName.EndsWith("accdb") Then
                 txtchemin.Text = .FileName
             End If
         End With
@@ -123,15 +119,15 @@ Public Class ClassAccess
     End Sub
 
     Public Sub Access_2007_2016(ByVal txtchemin As TextBox)
-        Dim x23 As New OpenFileDialog
-        With x23
+        Dim dialog As New OpenFileDialog
+        With dialog
             .ShowHelp = True
             .Title = "choose database access al version"
             .Filter = "Access 2007-2016(*.accdb)|*.accdb"
             .ShowDialog()
 
 
-            If .FileName.Length And CInt(.FileName.EndsWith("mdb")) Or CInt(.FileName.EndsWith("accdb")) Then
+            If .FileName.Length And .FileName.EndsWith("mdb") Or .FileName.EndsWith("accdb") Then
                 txtchemin.Text = .FileName
             End If
         End With

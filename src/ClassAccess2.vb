@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class ClassAccess2
     Public mytb2 As New DataTable
-    Public xyz2 As New DataTable
+    Public fieldSchema2 As New DataTable
     Public connectionstring2 As String
     ''' <summary>
     ''' Replaced in connectionaccess2 once the file path and password are known.
@@ -19,7 +19,6 @@ Public Class ClassAccess2
             dgvtable.Rows.Clear()
             Dim cheminfile As String = chemin.Text
             Dim password1 As String = password.Text
-            Dim nameFile As String = "MS Access -file: " & cheminfile
             If cheminfile = "" Then
                 MsgBox("لم يتم اختيار قاعدة بينات بعد")
                 Exit Sub
@@ -29,15 +28,15 @@ Public Class ClassAccess2
             If Not chkcodeaccess.Checked Then
                 ' Files ending in "accdb" use the ACE provider, and every other path uses Jet 4.0.
                 If cheminfile.EndsWith("accdb") Then
-                    connectionstring2 = [String].Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Persist Security info=false;", cheminfile)
+                    connectionstring2 = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Persist Security info=false;", cheminfile)
                 Else
-                    connectionstring2 = [String].Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Persist Security info=false;", cheminfile)
+                    connectionstring2 = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Persist Security info=false;", cheminfile)
                 End If
             Else
                 If cheminfile.EndsWith("accdb") Then
-                    connectionstring2 = [String].Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
+                    connectionstring2 = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
                 Else
-                    connectionstring2 = [String].Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
+                    connectionstring2 = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};", cheminfile, password1)
                 End If
             End If
             cnn.Close()
@@ -48,7 +47,7 @@ Public Class ClassAccess2
             Dim tableRes As String() = New String(3) {}
             tableRes(3) = "TABLE"
             mytb2 = cnn.GetSchema("TABLES", tableRes)
-            For i As Integer = 0 To mytb2.Rows.Count - 1 Step 1
+            For i As Integer = 0 To mytb2.Rows.Count - 1
                 ' Column 2 of the Tables schema is TABLE_NAME.
                 dgvtable.Rows.Add(mytb2.Rows(i)(2).ToString())
             Next i
@@ -59,28 +58,27 @@ Public Class ClassAccess2
     End Sub
     Public Sub showfieldsaccess2(dgv As DataGridView, table As String)
         Try
-            xyz2.Clear()
+            fieldSchema2.Clear()
             dgv.DataSource = Nothing
             dgv.Rows.Clear()
-            Dim tableName As [String] = table
-            ' If mytb2 has no rows, xyz2 stays cleared and no fields are listed.
+            ' If mytb2 has no rows, fieldSchema2 stays cleared and no fields are listed.
             For Each row As Object In mytb2.Rows
                 Dim command As OleDbCommand = cnn.CreateCommand()
                 ' Doubling "]" keeps a name like "a]b" as one bracketed identifier. TOP 1 is used
                 ' because only the schema is read.
-                command.CommandText = [String].Format("select top 1 * from [{0}]", Replace(tableName, "]", "]]"))
+                command.CommandText = String.Format("select top 1 * from [{0}]", Replace(table, "]", "]]"))
                 Dim reader As OleDbDataReader = command.ExecuteReader(CommandBehavior.KeyInfo)
-                xyz2 = reader.GetSchemaTable()
+                fieldSchema2 = reader.GetSchemaTable()
                 reader.Close()
             Next row
-            For Each xxx As DataRow In xyz2.Rows
+            For Each field As DataRow In fieldSchema2.Rows
                 Dim idx As Integer = dgv.Rows.Add()
-                dgv.Rows(idx).Cells(0).Value = xxx.Item(0).ToString()
+                dgv.Rows(idx).Cells(0).Value = field.Item(0).ToString()
                 ' Schema column 5 is DataType, so "System.Int32" is shown as "Int32".
-                dgv.Rows(idx).Cells(1).Value = xxx.Item(5).ToString().Replace("System.", "")
-            Next xxx
-        Catch ex2 As Exception
-            MsgBox(ex2.Message)
+                dgv.Rows(idx).Cells(1).Value = field.Item(5).ToString().Replace("System.", "")
+            Next field
+        Catch ex As Exception
+            MsgBox(ex.Message)
             cnn.Close()
         End Try
     End Sub
