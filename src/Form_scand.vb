@@ -4,8 +4,8 @@ Imports System.Data
 Imports System.Data.OleDb
 
 Public Class Form_scand
-    Dim clconacssess As New ClassAccess
-    Dim clconacssess2 As New ClassAccess2
+    Dim clconaccess As New ClassAccess
+    Dim clconaccess2 As New ClassAccess2
 
     ''' <summary>
     ''' Both ButOK and Button2 are routed to this handler.
@@ -61,9 +61,9 @@ Public Class Form_scand
         ' This compares the visible item text, so it must match the combo item exactly. Any other
         ' selection takes the 2007-2016 branch.
         If txtdatatype.Text = "Access 1997-2003" Then
-            clconacssess.Access_1997_2003(txtpath)
+            clconaccess.Access_1997_2003(txtpath)
         Else
-            clconacssess.Access_2007_2016(txtpath)
+            clconaccess.Access_2007_2016(txtpath)
         End If
 
     End Sub

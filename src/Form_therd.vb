@@ -5,8 +5,8 @@
 ''' </summary>
 Public Class Form_therd
 
-    Dim clconacssess As New ClassAccess
-    Dim clconacssess2 As New ClassAccess2
+    Dim clconaccess As New ClassAccess
+    Dim clconaccess2 As New ClassAccess2
     ''' <summary>
     ''' database2 is a one-shot flag between ButOK and Activated. Each string collects the text for
     ''' one print option and only grows; nothing here clears it.
@@ -18,7 +18,7 @@ Public Class Form_therd
 
         ' Refills DataGridView3 with the fields of the clicked A table. The field compare assumes
         ' this grid still holds the table in DataGridView2's current cell.
-        clconacssess.showfieldsaccess(DataGridView3, DataGridView2.CurrentCell.Value.ToString)
+        clconaccess.showfieldsaccess(DataGridView3, DataGridView2.CurrentCell.Value.ToString)
 
     End Sub
 
@@ -30,9 +30,9 @@ Public Class Form_therd
 
         If database2 = True Then
 
-            clconacssess2.connectionaccess2(Form_scand.txtpath, Form_scand.txtpass, Form_scand.Checkuser_and_pass, DataGridView4)
+            clconaccess2.connectionaccess2(Form_scand.txtpath, Form_scand.txtpass, Form_scand.Checkuser_and_pass, DataGridView4)
             ' When B has no tables, the fields grid is only cleared.
-            clconacssess2.showfieldsaccess2(DataGridView1, If(DataGridView4.Rows.Count > 0, DataGridView4.Item(0, 0).Value.ToString, ""))
+            clconaccess2.showfieldsaccess2(DataGridView1, If(DataGridView4.Rows.Count > 0, DataGridView4.Item(0, 0).Value.ToString, ""))
             TextOther.Text = dataone.Text + " --> A" + Environment.NewLine
             TextOther.Text += datatow.Text + " --> B" + Environment.NewLine
             ' Every report string gets the same A/B legend, so each saved file can be read on its
@@ -111,10 +111,10 @@ Public Class Form_therd
 
         ' The first database is loaded only while Form_scand.Butshow is visible.
         If Form_scand.Butshow.Visible = True Then
-            clconacssess.connectionaccess(Form_scand.txtpath, Form_scand.txtpass, Form_scand.Checkuser_and_pass, DataGridView2)
+            clconaccess.connectionaccess(Form_scand.txtpath, Form_scand.txtpass, Form_scand.Checkuser_and_pass, DataGridView2)
 
             ' When A has no tables, the fields grid is only cleared.
-            clconacssess.showfieldsaccess(DataGridView3, If(DataGridView2.Rows.Count > 0, DataGridView2.Item(0, 0).Value.ToString, ""))
+            clconaccess.showfieldsaccess(DataGridView3, If(DataGridView2.Rows.Count > 0, DataGridView2.Item(0, 0).Value.ToString, ""))
 
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class Form_therd
 
                 End If
             End If
-            clconacssess2.showfieldsaccess2(DataGridView1, DataGridView4.CurrentCell.Value.ToString)
+            clconaccess2.showfieldsaccess2(DataGridView1, DataGridView4.CurrentCell.Value.ToString)
             TextOther.Text += Environment.NewLine + "-------------------------------------" + Environment.NewLine
             TextOther.Text += "A." + DataGridView2.CurrentCell.Value.ToString + "  With  B." + DataGridView4.CurrentCell.Value.ToString + Environment.NewLine + Environment.NewLine
             samFilde += Environment.NewLine + "-------------------------------------" + Environment.NewLine + "A." + DataGridView2.CurrentCell.Value.ToString + "  With  B." + DataGridView4.CurrentCell.Value.ToString + Environment.NewLine + Environment.NewLine
@@ -237,34 +237,34 @@ Public Class Form_therd
 
     Private Sub ButSave_Click(sender As Object, e As EventArgs) Handles ButSave.Click
         ' The folder name is built from dataone and datatow under My_Work in the startup folder.
-        Dim sdrpath As String = Application.StartupPath + "\My_Work\" + dataone.Text + "_With_" + datatow.Text
+        Dim folderPath As String = Application.StartupPath + "\My_Work\" + dataone.Text + "_With_" + datatow.Text
         ' An existing folder stops the save entirely; files are only written into a newly created
         ' folder.
-        If IO.Directory.Exists(sdrpath) Then
-            MessageBox.Show(" المجلد موجود مسبقا " + IO.Path.GetFileName(sdrpath), "تنبية", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign)
+        If IO.Directory.Exists(folderPath) Then
+            MessageBox.Show(" المجلد موجود مسبقا " + IO.Path.GetFileName(folderPath), "تنبية", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign)
         Else
-            IO.Directory.CreateDirectory(sdrpath)
+            IO.Directory.CreateDirectory(folderPath)
 
             ' Only samTable, dfrTable, samFilde and dfrFilde are saved. Closing each StreamWriter
             ' also closes its FileStream.
-            Dim Fs1 As New IO.FileStream(sdrpath + "\الجداول المتطابقة.txt", IO.FileMode.Create)
+            Dim Fs1 As New IO.FileStream(folderPath + "\الجداول المتطابقة.txt", IO.FileMode.Create)
             Dim Sw1 As New IO.StreamWriter(Fs1)
             Sw1.Write(samTable)
             Sw1.Close()
-            Dim Fs11 As New IO.FileStream(sdrpath + "\الجداول غير المتطابقة.txt", IO.FileMode.Create)
-            Dim Sw11 As New IO.StreamWriter(Fs11)
-            Sw11.Write(dfrTable)
-            Sw11.Close()
-            Dim Fs As New IO.FileStream(sdrpath + "\الحقول المتطابقة.txt", IO.FileMode.Create)
-            Dim Sw As New IO.StreamWriter(Fs)
-            Sw.Write(samFilde)
-            Sw.Close()
-            Dim Fs2 As New IO.FileStream(sdrpath + "\الحقول غير المتطابقة.txt", IO.FileMode.Create)
+            Dim Fs2 As New IO.FileStream(folderPath + "\الجداول غير المتطابقة.txt", IO.FileMode.Create)
             Dim Sw2 As New IO.StreamWriter(Fs2)
-            Sw2.Write(dfrFilde)
+            Sw2.Write(dfrTable)
             Sw2.Close()
+            Dim Fs3 As New IO.FileStream(folderPath + "\الحقول المتطابقة.txt", IO.FileMode.Create)
+            Dim Sw3 As New IO.StreamWriter(Fs3)
+            Sw3.Write(samFilde)
+            Sw3.Close()
+            Dim Fs4 As New IO.FileStream(folderPath + "\الحقول غير المتطابقة.txt", IO.FileMode.Create)
+            Dim Sw4 As New IO.StreamWriter(Fs4)
+            Sw4.Write(dfrFilde)
+            Sw4.Close()
 
-            MessageBox.Show(" تم إنشاء المجلد والملفات بنجاح " + IO.Path.GetFileName(sdrpath), "إنشاء", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign)
+            MessageBox.Show(" تم إنشاء المجلد والملفات بنجاح " + IO.Path.GetFileName(folderPath), "إنشاء", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign)
 
         End If
     End Sub
